@@ -67,6 +67,18 @@ Namespace ServiceReference1
     
     '''<remarks/>
     <System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
+     System.ServiceModel.MessageContractAttribute(IsWrapped:=false)>  _
+    Partial Public Class AddDataResponse
+        
+        '''<remarks/>
+        <System.ServiceModel.MessageBodyMemberAttribute(Namespace:="", Order:=0)>  _
+        Public returnstr As String
+    End Class
+    
+    '''<remarks/>
+    <System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0")>  _
     Partial Public Class KPWSDLFileClient
         Inherits System.ServiceModel.ClientBase(Of Servicephp.ServiceReference1.KPWSDLFile)
